@@ -94,6 +94,11 @@ Public Class Form1
         If e.Control Then e.Handled = True
     End Sub
 
+    Private Sub RichTextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        ' While the typed text is wrong, only Backspace goes through, to erase the error.
+        If PeriodeErreur And e.KeyChar <> ControlChars.Back Then e.Handled = True
+    End Sub
+
     Private Sub RichTextBox1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles RichTextBox1.LostFocus, RichTextBox2.LostFocus, RichTextBox3.LostFocus, RichTextBox4.LostFocus, RichTextBox5.LostFocus, RichTextBox6.LostFocus, lblTexte1.LostFocus, lblTexte2.LostFocus, lblTexte3.LostFocus, lblTexte4.LostFocus, lblTexte5.LostFocus, lblTexte6.LostFocus
         ' Sends focus back to the current typing box whenever a line or typing box loses it.
         zonesFrappe(intChampEnCours - 1).Focus()

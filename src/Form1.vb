@@ -57,7 +57,8 @@ Public Class Form1
                 ctl.Text = ""
             End If
         Next
-        Do Until strTexte2 = ""
+        ' Only lblTexte1 to lblTexte7 exist, so at most seven lines are filled.
+        Do Until strTexte2 = "" Or intChamp > 7
             ' 75 matches the MaxLength of each typing box, so a model line never holds more than
             ' its box accepts.
             If Len(strTexte2) > 75 Then
@@ -68,9 +69,8 @@ Public Class Form1
                     ' that space before moving on.
                     strSouschaine = Mid(strSouschaine, 1, posEspace)
                 End If
-                ' Only lblTexte1 to lblTexte7 exist, so the text must fit in seven lines.
                 CType(Me.pnlFrappe.Controls("lblTexte" & intChamp), System.Windows.Forms.RichTextBox).Text = strSouschaine
-                strTexte2 = Mid(strTexte2, posEspace + 1, Len(strTexte2) - (75 - (posEspace - 1)))
+                strTexte2 = Mid(strTexte2, Len(strSouschaine) + 1)
             Else
                 CType(Me.pnlFrappe.Controls("lblTexte" & intChamp), System.Windows.Forms.RichTextBox).Text = Mid(strTexte2, 1, Len(strTexte2) + 1)
                 strTexte2 = ""

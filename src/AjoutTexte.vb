@@ -7,6 +7,7 @@ Public Class AjoutTexte
             ' Form1 is the default instance, the same main window the application opens at
             ' startup.
             Form1.ChargerTexte(txtTexte.Text)
+            Form1.EffacerFrappe(False)
             Me.Close()
         End If
     End Sub

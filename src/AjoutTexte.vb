@@ -19,11 +19,13 @@ Public Class AjoutTexte
     End Sub
 
     Private Sub txtTexte_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTexte.TextChanged
+        Dim intCurseur As Integer = Len(Mid(txtTexte.Text, 1, txtTexte.SelectionStart).Replace(vbCr, "").Replace(vbLf, ""))
         txtTexte.Text = txtTexte.Text.Replace(Environment.NewLine, "")
         txtTexte.Text = txtTexte.Text.Replace(ChrW(13) + ChrW(10), "")
         txtTexte.Text = txtTexte.Text.Replace(vbCr, "")
         txtTexte.Text = txtTexte.Text.Replace(vbLf, "")
-        ' Reassigning Text resets the caret, so it is put back at the end of the text.
-        txtTexte.SelectionStart = txtTexte.TextLength
+        ' Reassigning Text resets the caret, so it is put back after the characters that were
+        ' before it, less the removed line breaks.
+        txtTexte.SelectionStart = intCurseur
     End Sub
 End Class

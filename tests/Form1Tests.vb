@@ -132,15 +132,22 @@ Public Class Form1Tests
     Public Sub ChangerTexte_ParLaBoiteDeDialogue()
         Lancer(Sub(f)
                    Dim texteDialogue As String = Nothing
+                   Dim curseur As Integer
                    Taper(f.RichTextBox1, f.lblTexte1.Text)
                    f.dblRecord = 30
                    f.lblRecord.Text = "30.00 MPM"
                    PendantModal(Sub()
+                                    ' Typing in the middle of the text leaves the caret there.
+                                    ZDLike.My.MyProject.Forms.AjoutTexte.txtTexte.Text = "Un neuf"
+                                    ZDLike.My.MyProject.Forms.AjoutTexte.txtTexte.SelectionStart = 2
+                                    ZDLike.My.MyProject.Forms.AjoutTexte.txtTexte.SelectedText = " texte"
+                                    curseur = ZDLike.My.MyProject.Forms.AjoutTexte.txtTexte.SelectionStart
                                     ZDLike.My.MyProject.Forms.AjoutTexte.txtTexte.Text = "Un texte" & vbCrLf & "neuf"
                                     texteDialogue = ZDLike.My.MyProject.Forms.AjoutTexte.txtTexte.Text
                                     ZDLike.My.MyProject.Forms.AjoutTexte.btnCharger.PerformClick()
                                 End Sub)
                    f.btnModifierTexte.PerformClick()
+                   Assert.Equal(8, curseur)
                    Assert.Equal("Un texteneuf", texteDialogue)
                    Assert.Equal("Un texteneuf", f.lblTexte1.Text)
                    Assert.Equal(1, f.intDernierChamp)

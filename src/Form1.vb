@@ -99,7 +99,7 @@ Public Class Form1
         If PeriodeErreur And e.KeyChar <> ControlChars.Back Then e.Handled = True
     End Sub
 
-    Private Sub RichTextBox1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles RichTextBox1.LostFocus, RichTextBox2.LostFocus, RichTextBox3.LostFocus, RichTextBox4.LostFocus, RichTextBox5.LostFocus, RichTextBox6.LostFocus, lblTexte1.LostFocus, lblTexte2.LostFocus, lblTexte3.LostFocus, lblTexte4.LostFocus, lblTexte5.LostFocus, lblTexte6.LostFocus
+    Private Sub RichTextBox1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles RichTextBox1.LostFocus, RichTextBox2.LostFocus, RichTextBox3.LostFocus, RichTextBox4.LostFocus, RichTextBox5.LostFocus, RichTextBox6.LostFocus, RichTextBox7.LostFocus, lblTexte1.LostFocus, lblTexte2.LostFocus, lblTexte3.LostFocus, lblTexte4.LostFocus, lblTexte5.LostFocus, lblTexte6.LostFocus, lblTexte7.LostFocus
         ' Sends focus back to the current typing box whenever a line or typing box loses it.
         zonesFrappe(intChampEnCours - 1).Focus()
     End Sub
@@ -133,7 +133,7 @@ Public Class Form1
         ' The input is correct so far only if it equals the model prefix of the same length.
         If sender.text = Mid(labelAssocie.Text, 1, Len(sender.text)) Then
             PeriodeErreur = False
-            sender.SelectionStart = 1
+            sender.SelectionStart = 0
             sender.SelectionLength = Len(sender.text)
             sender.SelectionColor = System.Drawing.Color.Black
             sender.SelectionStart = Len(sender.text)

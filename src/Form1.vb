@@ -69,10 +69,10 @@ Public Class Form1
                     ' that space before moving on.
                     strSouschaine = Mid(strSouschaine, 1, posEspace)
                 End If
-                CType(Me.pnlFrappe.Controls("lblTexte" & intChamp), System.Windows.Forms.RichTextBox).Text = strSouschaine
+                Me.pnlFrappe.Controls("lblTexte" & intChamp).Text = strSouschaine
                 strTexte2 = Mid(strTexte2, Len(strSouschaine) + 1)
             Else
-                CType(Me.pnlFrappe.Controls("lblTexte" & intChamp), System.Windows.Forms.RichTextBox).Text = Mid(strTexte2, 1, Len(strTexte2) + 1)
+                Me.pnlFrappe.Controls("lblTexte" & intChamp).Text = strTexte2
                 strTexte2 = ""
             End If
             intChamp += 1

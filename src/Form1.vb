@@ -46,23 +46,23 @@ Public Class Form1
 
         Dim ctl As Control
         Dim posEspace As Integer
-        Dim strTexte2 As String
+        Dim strReste As String
         Dim strSouschaine As String
         Dim intChamp As Integer = 1
 
         strTexteATaper = strTexte
-        strTexte2 = strTexte
+        strReste = strTexte
         For Each ctl In Me.pnlFrappe.Controls
             If TypeOf ctl Is System.Windows.Forms.RichTextBox Then
                 ctl.Text = ""
             End If
         Next
         ' Only lblTexte1 to lblTexte7 exist, so at most seven lines are filled.
-        Do Until strTexte2 = "" Or intChamp > 7
+        Do Until strReste = "" Or intChamp > 7
             ' 75 matches the MaxLength of each typing box, so a model line never holds more than
             ' its box accepts.
-            If Len(strTexte2) > 75 Then
-                strSouschaine = Mid(strTexte2, 1, 75)
+            If Len(strReste) > 75 Then
+                strSouschaine = Mid(strReste, 1, 75)
                 posEspace = InStrRev(strSouschaine, " ")
                 If posEspace <> 0 Then
                     ' The break keeps the trailing space on the shown line, so the user must type
@@ -70,10 +70,10 @@ Public Class Form1
                     strSouschaine = Mid(strSouschaine, 1, posEspace)
                 End If
                 Me.pnlFrappe.Controls("lblTexte" & intChamp).Text = strSouschaine
-                strTexte2 = Mid(strTexte2, Len(strSouschaine) + 1)
+                strReste = Mid(strReste, Len(strSouschaine) + 1)
             Else
-                Me.pnlFrappe.Controls("lblTexte" & intChamp).Text = strTexte2
-                strTexte2 = ""
+                Me.pnlFrappe.Controls("lblTexte" & intChamp).Text = strReste
+                strReste = ""
             End If
             intChamp += 1
         Loop

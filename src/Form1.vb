@@ -106,7 +106,7 @@ Public Class Form1
 
     Private Sub Frappe(ByVal sender As Object, ByVal e As System.EventArgs) Handles RichTextBox1.TextChanged, RichTextBox2.TextChanged, RichTextBox3.TextChanged, RichTextBox4.TextChanged, RichTextBox5.TextChanged, RichTextBox6.TextChanged, RichTextBox7.TextChanged
 
-        Dim labelAssocie As New System.Windows.Forms.RichTextBox()
+        Dim labelAssocie As System.Windows.Forms.RichTextBox = Nothing
         Dim dblVitesse As Double
 
         If sender Is RichTextBox1 Then

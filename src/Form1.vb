@@ -193,14 +193,14 @@ Public Class Form1
 
     Public Function CalculMPM() As Double
         Dim dblFin As Double = Now.TimeOfDay.TotalMilliseconds
-        Dim dblBase1 As Double
+        Dim dblCaracteresParMinute As Double
 
         tsEcoule = dblFin - dateDebut
         ' Example: 300 characters in 60000 ms gives 300 characters per minute, and dividing by 6
         ' gives 50 MPM.
-        dblBase1 = intCaracteresFrappes() / (tsEcoule / 1000 / 60) '1000 pour ms. 60 pour minute
+        dblCaracteresParMinute = intCaracteresFrappes() / (tsEcoule / 1000 / 60) '1000 pour ms. 60 pour minute
         ' A word counts as 6 characters.
-        CalculMPM = dblBase1 / 6
+        CalculMPM = dblCaracteresParMinute / 6
     End Function
 
     Private Sub tmrVitesse_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrVitesse.Tick

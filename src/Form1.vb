@@ -9,10 +9,10 @@ Public Class Form1
     Public zonesFrappe(6) As RichTextBox
     Public lngCaracteresFrappes As Integer
     ''' <summary>
-    ''' Milliseconds since midnight, not dates.
+    ''' Times of day, in milliseconds since midnight.
     ''' </summary>
-    Public dateDebut, dateFin As Double
-    Public tsEcoule As Double
+    Public dblHeureDebut, dblHeureFin As Double
+    Public dblEcoule As Double
     Public strTexteATaper As String
 
     Public Sub New()
@@ -126,7 +126,7 @@ Public Class Form1
         End If
 
         If Len(RichTextBox1.Text) = 1 Then
-            dateDebut = Now.TimeOfDay.TotalMilliseconds
+            dblHeureDebut = Now.TimeOfDay.TotalMilliseconds
             tmrVitesse.Enabled = True
         End If
 
@@ -195,10 +195,10 @@ Public Class Form1
         Dim dblFin As Double = Now.TimeOfDay.TotalMilliseconds
         Dim dblCaracteresParMinute As Double
 
-        tsEcoule = dblFin - dateDebut
+        dblEcoule = dblFin - dblHeureDebut
         ' Example: 300 characters in 60000 ms gives 300 characters per minute, and dividing by 6
         ' gives 50 MPM.
-        dblCaracteresParMinute = intCaracteresFrappes() / (tsEcoule / 1000 / 60) '1000 pour ms. 60 pour minute
+        dblCaracteresParMinute = intCaracteresFrappes() / (dblEcoule / 1000 / 60) '1000 pour ms. 60 pour minute
         ' A word counts as 6 characters.
         CalculMPM = dblCaracteresParMinute / 6
     End Function

@@ -21,7 +21,7 @@ Public Class AjoutTexte
     Private Sub txtTexte_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTexte.TextChanged
         Dim intCurseur As Integer = Len(Mid(txtTexte.Text, 1, txtTexte.SelectionStart).Replace(vbCr, "").Replace(vbLf, ""))
         txtTexte.Text = txtTexte.Text.Replace(Environment.NewLine, "")
-        txtTexte.Text = txtTexte.Text.Replace(ChrW(13) + ChrW(10), "")
+        txtTexte.Text = txtTexte.Text.Replace(vbCrLf, "")
         txtTexte.Text = txtTexte.Text.Replace(vbCr, "")
         txtTexte.Text = txtTexte.Text.Replace(vbLf, "")
         ' Reassigning Text resets the caret, so it is put back after the characters that were

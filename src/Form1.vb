@@ -15,17 +15,6 @@ Public Class Form1
     Public dblEcoule As Double
     Public strTexteATaper As String
 
-    Public Sub New()
-        InitializeComponent()
-        AddHandler RichTextBox1.KeyPress, AddressOf RichTextBox1_KeyPress
-        AddHandler RichTextBox2.KeyPress, AddressOf RichTextBox1_KeyPress
-        AddHandler RichTextBox3.KeyPress, AddressOf RichTextBox1_KeyPress
-        AddHandler RichTextBox4.KeyPress, AddressOf RichTextBox1_KeyPress
-        AddHandler RichTextBox5.KeyPress, AddressOf RichTextBox1_KeyPress
-        AddHandler RichTextBox6.KeyPress, AddressOf RichTextBox1_KeyPress
-        AddHandler RichTextBox7.KeyPress, AddressOf RichTextBox1_KeyPress
-    End Sub
-
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         EnregistrerTexte()
     End Sub
@@ -94,7 +83,7 @@ Public Class Form1
         If e.Control Then e.Handled = True
     End Sub
 
-    Private Sub RichTextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub RichTextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles RichTextBox1.KeyPress, RichTextBox2.KeyPress, RichTextBox3.KeyPress, RichTextBox4.KeyPress, RichTextBox5.KeyPress, RichTextBox6.KeyPress, RichTextBox7.KeyPress
         ' While the typed text is wrong, only Backspace goes through, to erase the error.
         If PeriodeErreur And e.KeyChar <> ControlChars.Back Then e.Handled = True
     End Sub
